@@ -7,6 +7,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class radiology_radiologyresultdelivery_aspx
         Inherits Global.Radiology_ResultDelivery
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
