@@ -22,7 +22,7 @@ Public Class LoginStandIn
             context.Response.Redirect(returnUrl)
         End If
         context.Response.ContentType = "text/html"
-        context.Response.Write("<!DOCTYPE html><html><head><title>Sign in (stand-in)</title></head><body>" &
+        context.Response.Write("<!DOCTYPE html><html><head><title>Sign in (stand-in)</title><link rel=""icon"" href=""data:,"" /></head><body>" &
             "<h3>Sign in (stand-in for the hospital's sign-in service)</h3><form method=""post"">" &
             "<p>User code <input name=""UserCode"" value=""U001"" /></p>" &
             "<p>User name <input name=""UserName"" value=""Asha Menon"" /></p>" &

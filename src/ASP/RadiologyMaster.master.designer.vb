@@ -32,7 +32,7 @@ Namespace ASP
         Private Function __BuildControlHead() As HtmlHead
             Dim ctrl As HtmlHead = New HtmlHead("head")
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    <meta charset=""utf-8"" />" & vbCrLf &
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    <meta charset=""utf-8"" />" & vbCrLf & "    <link rel=""icon"" href=""data:,"" />" & vbCrLf &
                 "    <link rel=""stylesheet"" href=""../node_modules/jquery-ui-dist/jquery-ui.min.css"" />" & vbCrLf &
                 "    <script src=""../node_modules/jquery/dist/jquery.min.js""></script>" & vbCrLf &
                 "    <script src=""../node_modules/jquery-ui-dist/jquery-ui.min.js""></script>" & vbCrLf & "    "))
