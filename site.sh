@@ -82,9 +82,12 @@ CONF
 }
 
 stop() {
-  for name in nginx fastcgi postgresql; do
+  # TERM stops nginx and Mono at once; INT is PostgreSQL's fast shutdown.
+  for name in nginx:TERM fastcgi:TERM postgresql:INT; do
+    local signal=${name#*:}
+    name=${name%:*}
     if [ -f "$RUN/$name.pid" ]; then
-      kill -INT "$(cat "$RUN/$name.pid")" 2>/dev/null || true
+      kill -"$signal" "$(cat "$RUN/$name.pid")" 2>/dev/null || true
       rm -f "$RUN/$name.pid"
     fi
   done
@@ -93,6 +96,7 @@ stop() {
 case "${1:-start}" in
   start)
     mkdir -p "$RUN"
+    stop
     install_missing
     start_postgresql
     start_site

@@ -26,7 +26,7 @@ INSERT INTO FILM VALUES ('F1417', '14x17 Film'), ('F1012', '10x12 Film'), ('F081
 
 INSERT INTO BILLLINE VALUES
     (1001, 1, 'B1001', CURRENT_DATE - 1 + time '09:15', 'RD000101', 'XR01', 'RAD1', 'OP', 'N', 'RO5001'),  -- VVIP, a bill with two lines
-    (1001, 2, 'B1001', CURRENT_DATE - 1 + time '09:15', 'RD000101', 'US01', 'RAD1', 'OP', 'N', 'RO5002'),
+    (1001, 2, 'B1001', CURRENT_DATE - 1 + time '09:15', 'RD000101', 'XR02', 'RAD1', 'OP', 'N', 'RO5002'),
     (1002, 1, 'B1002', CURRENT_DATE - 2 + time '11:40', 'RD000102', 'CT01', 'RAD1', 'IP', 'N', 'RO5003'),  -- VIP, a line with two films
     (1003, 1, 'B1003', CURRENT_DATE + time '00:30',     'RD000103', 'XR02', 'RAD1', 'IP', 'Y', 'RO5004'),  -- emergency
     (1004, 1, 'B1004', CURRENT_DATE - 3 + time '15:05', 'RD000104', 'US01', 'RAD1', 'OP', 'N', 'RO5005'),  -- delivered
@@ -35,7 +35,7 @@ INSERT INTO BILLLINE VALUES
 
 INSERT INTO BILLLINEFILM VALUES
     (1001, 1, 'F1417', 1),
-    (1001, 2, 'F0810', 2),
+    (1001, 2, 'F1417', 2),
     (1002, 1, 'F1417', 1),
     (1002, 1, 'CD', 1),
     (1003, 1, 'F1012', 1),
