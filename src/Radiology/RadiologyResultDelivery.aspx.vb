@@ -435,7 +435,7 @@ Public Class Radiology_ResultDelivery
                     _genFn.RunScript(Me, "ShowError('Error','Error On Save ');", True)
                 End If
             Else
-                _genFn.RunScript(Me, "ShowError('Error','" & objReturn & "');", True)
+                _genFn.RunScript(Me, "ShowError('Error','" & HttpUtility.JavaScriptStringEncode(objReturn) & "');", True)
             End If
 
         Catch ex As Exception
