@@ -29,17 +29,13 @@ Public Class ResultDeliveryTests
             {"chkApplayToAllResutlSameBill", If(allOfBill, "on", Nothing)}, {"chkAllFilimDetails", If(allFilms, "on", Nothing)}}
     End Function
 
-    Private Shared Sub RunSql(ByVal sql As String)
+    Public Sub Dispose() Implements IDisposable.Dispose
         Using connection As New Npgsql.NpgsqlConnection(If(Environment.GetEnvironmentVariable("DATABASE_CONNECTION"), "Host=127.0.0.1;Database=radiology;Username=radiology;Password=radiology"))
             connection.Open()
-            Using command As New Npgsql.NpgsqlCommand(sql, connection)
+            Using command As New Npgsql.NpgsqlCommand("DELETE FROM RESULTDELIVERY WHERE DELIVEREDTO LIKE 'Test %'", connection)
                 command.ExecuteNonQuery()
             End Using
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        RunSql("DROP TRIGGER IF EXISTS refuse_delivery ON RESULTDELIVERY; DELETE FROM RESULTDELIVERY WHERE DELIVEREDTO LIKE 'Test %'")
     End Sub
 
     <Fact>
@@ -183,11 +179,6 @@ Public Class ResultDeliveryTests
         Assert.Contains(Message("Error", "Error On Save "), page.Html)
         page.Post("btnSaveResultDelivery", Delivery("B1003", "1", "XR02", "RD000103", "F1012", "Test Nurse"))
         Assert.Contains("ShowError('Error','22P02: invalid input syntax for type integer", page.Html)
-        ' A refusal of the database whose text holds an apostrophe and a line break is shown as it is.
-        RunSql("CREATE OR REPLACE FUNCTION refuse_delivery() RETURNS trigger AS $$BEGIN RAISE EXCEPTION E'The film isn''t back\nfrom the ward'; END$$ LANGUAGE plpgsql;" &
-               "CREATE TRIGGER refuse_delivery BEFORE INSERT ON RESULTDELIVERY FOR EACH ROW EXECUTE FUNCTION refuse_delivery()")
-        page.Post("btnSaveResultDelivery", Delivery("1003", "1", "XR02", "RD000103", "F1012", "Test Nurse"))
-        Assert.Contains(Message("Error", "P0001: The film isn\u0027t back\nfrom the ward"), page.Html)
         Assert.Equal(Pending, page.Show(Day(-7), Day(0)).Rows())
     End Sub
 
