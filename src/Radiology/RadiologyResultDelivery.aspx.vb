@@ -95,32 +95,25 @@ Public Class Radiology_ResultDelivery
                 FillProcedures()
             End If
             FillNotDeliveryDetails()
-            Dim SessionVal As Object = Session("UserName")
             FocuscmbWiseSelection()
         End If
         ' Runs on every request, including postbacks, not just the first load.
         _genFn.RunScript(Me, "DateFunction();", True)
     End Sub
     Public Sub FillProcedures()
-        Dim dtGroups As New DataTable
+        Dim dtGroups As DataTable
         Dim cntR As Integer
         Dim activtab As String
         Dim Selchkbox As String
-        Dim strNursegroupCode As String = ""
-        Dim lstrsplitcode As String
-        Dim objOPConsultaionBLL As LabResultBLL
+        Dim strProcedureGroupsHtml As String = ""
+        Dim objLabResultBLL As LabResultBLL
         activtab = ""
         Selchkbox = ""
-        lstrsplitcode = ""
-        activtab = ""
-        Selchkbox = ""
-        dtGroups.Clear()
         cntR = 0
-        objOPConsultaionBLL = New LabResultBLL
-        dtGroups = objOPConsultaionBLL.GetProcedureGroups(Request("Module"), Session("UserCode"))
-        lstrsplitcode = hdnNSCode.Value
+        objLabResultBLL = New LabResultBLL
+        dtGroups = objLabResultBLL.GetProcedureGroups(Request("Module"), Session("UserCode"))
         If dtGroups.Rows.Count > 0 Then
-            strNursegroupCode = "<span style=""line-height: 10px;margin-top: -10px;"" class='DocSelTitle'><input type='checkbox' id='ChkAll' runat='server' style='float: left;margin-right: 19px;'/>Change Procedure Groups</span> <img id='imgNurseClose' src='../Img/whiteclose.png' title='Close' class='BoxClose' style='background: rgb(100, 93, 93);width: 14px;height: 14px;margin-right: 6px;margin-top:19px;'><ul>"
+            strProcedureGroupsHtml = "<span style=""line-height: 10px;margin-top: -10px;"" class='DocSelTitle'><input type='checkbox' id='ChkAll' runat='server' style='float: left;margin-right: 19px;'/>Change Procedure Groups</span> <img id='imgNurseClose' src='../Img/whiteclose.png' title='Close' class='BoxClose' style='background: rgb(100, 93, 93);width: 14px;height: 14px;margin-right: 6px;margin-top:19px;'><ul>"
             ' Groups are sorted by description, in the same order FillNotDeliveryDetails uses to
             ' build its code list.
             For Each dtRow As DataRow In dtGroups.Select("", "PGC_DESC")
@@ -141,12 +134,12 @@ Public Class Radiology_ResultDelivery
                 cntR = cntR + 1
                 ' Client script reads the data-Nscode attribute. Checkbox ids are numbered from 1
                 ' in sorted order, and each label points at its checkbox id.
-                strNursegroupCode = strNursegroupCode & "<li data-Nscode=" & dtRow("PG_CODE") & "><a href='#' " & activtab & "><input type='checkbox' " & Selchkbox & " id=chkProcedure" & cntR.ToString & " style='float: left;margin-right: 19px;top: 3px;'/><label for=chkProcedure" & cntR.ToString & ">" & Trim(StrConv(Trim(dtRow("PGC_DESC")), VbStrConv.ProperCase)) & "</label></a></li>"
+                strProcedureGroupsHtml = strProcedureGroupsHtml & "<li data-Nscode=" & dtRow("PG_CODE") & "><a href='#' " & activtab & "><input type='checkbox' " & Selchkbox & " id=chkProcedure" & cntR.ToString & " style='float: left;margin-right: 19px;top: 3px;'/><label for=chkProcedure" & cntR.ToString & ">" & Trim(StrConv(Trim(dtRow("PGC_DESC")), VbStrConv.ProperCase)) & "</label></a></li>"
             Next
-            strNursegroupCode = strNursegroupCode & "</ul>"
-            strNursegroupCode = strNursegroupCode & "<input type='button' class='NewButton' id='btnNurseOk' value='Ok' runat='server' style='width: 55px;margin-left: 147px;margin-top: 5px;margin-bottom: 5px;'/>"
-            strNursegroupCode = strNursegroupCode & "<input type='button' class='NewButton' id='btnNurseClose' value='Cancel' runat='server' style='width: 55px;margin-left: 4px' />"
-            divNurseStationSel.InnerHtml = strNursegroupCode
+            strProcedureGroupsHtml = strProcedureGroupsHtml & "</ul>"
+            strProcedureGroupsHtml = strProcedureGroupsHtml & "<input type='button' class='NewButton' id='btnNurseOk' value='Ok' runat='server' style='width: 55px;margin-left: 147px;margin-top: 5px;margin-bottom: 5px;'/>"
+            strProcedureGroupsHtml = strProcedureGroupsHtml & "<input type='button' class='NewButton' id='btnNurseClose' value='Cancel' runat='server' style='width: 55px;margin-left: 4px' />"
+            divNurseStationSel.InnerHtml = strProcedureGroupsHtml
         Else
             ' With no groups, the selector is emptied and hidden.
             divNurseStationSel.InnerHtml = ""
@@ -158,7 +151,7 @@ Public Class Radiology_ResultDelivery
             Dim fromDate As New DateTime
             Dim toDate As New DateTime
             Dim objRadBLL As New RadiologyBLL
-            Dim dtDelivery As New DataTable
+            Dim dtDelivery As DataTable
             Dim objLabResultBLL As LabResultBLL
             Dim dtGroups As DataTable
             Dim strcode As String
@@ -200,7 +193,6 @@ Public Class Radiology_ResultDelivery
             If strcode.Trim.Length <= 0 Then
                 _genFn.RunScript(Me, "ShowError('Warning','Procedure Proup Not Found ');$('#BTNprocedure').focus();", True)
             End If
-            dtDelivery.Clear()
             If radDelivered.Checked = True Then
                 ' TrimEnd removes the trailing comma left by QuotedCodeList or the loop above. An
                 ' empty code list is still passed on.
@@ -311,7 +303,7 @@ Public Class Radiology_ResultDelivery
                     rptResults.Visible = True
                 End If
 
-                Dim objRadParaMeterDTO As New RadiologyParameterDTO
+                Dim objRadParaMeterDTO As RadiologyParameterDTO
                 objRadParaMeterDTO = New RadiologyBLL().GetRadiologyParaMeterSettings(Session("HoCode"), Session("OutletCode"))
                 ' An acceptance setting of "N" hides the order acceptance column on the client.
                 If (objRadParaMeterDTO.orderAcceptenceRequResultEntry = "N") Then
@@ -395,7 +387,6 @@ Public Class Radiology_ResultDelivery
 
             objRadioBLL = New RadiologyBLL
             objRadResultDeliverDTO = New RadiologyResultDeliveryDTO
-            objReturn = New Object
             With objRadResultDeliverDTO
                 ' These keys come from hidden fields filled on the client when a result row is
                 ' chosen.
