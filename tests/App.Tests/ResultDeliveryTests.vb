@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The jobs of the Radiology Result Delivery page and the rules they rest on, driven over HTTP
+''' What the Radiology Result Delivery page does and the rules it rests on, driven over HTTP
 ''' as the page's own client drives them, on the sample records. Deliveries that a test records
 ''' go to "Test ..." and are removed after it.
 ''' </summary>
@@ -39,7 +39,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job1_OpenListsThePendingResultsOfTheUsersGroups()
+    Public Sub Open_ListsThePendingResultsOfTheUsersGroups()
         Dim page = PageSession.SignIn()
         Assert.Equal(Pending, page.Rows())
         Assert.Equal(PendingCounts, page.Counts())
@@ -60,7 +60,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job2_ShowReloadsForTheTypedRange()
+    Public Sub Show_ReloadsForTheTypedRange()
         Dim page = PageSession.SignIn().Show(Day(-30), Day(-2))
         Assert.Equal({"B1002-1/CD", "B1002-1/F1417", "B1005-1/F1417"}, page.Rows())
         Assert.Equal("0 2 2 1 0 3 0 2 2 1 0", page.Counts())
@@ -78,7 +78,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job3_FiltersNarrowTheListAndTheBadgesButNotTheTiles()
+    Public Sub Filter_NarrowsTheListAndTheBadgesButNotTheTiles()
         Dim page = PageSession.SignIn()
         page.Post("btnshow", New Dictionary(Of String, String) From {{"txtPatientName", "kumar"}, {"txtSubProcedure", "knee"}})
         Assert.Equal({"B1001-2/F1417"}, page.Rows())
@@ -102,7 +102,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job4_ATileShowsItsCategoryAndTotalShowsAll()
+    Public Sub Category_ATileShowsItsCategoryAndTotalShowsAll()
         Dim page = PageSession.SignIn().Post("btnshow", New Dictionary(Of String, String) From {{"Summery", "radOp"}})
         Assert.Equal({"B1001-1/F1417", "B1001-2/F1417"}, page.Rows())
         Assert.Contains("$('.OPSUB').addClass('SummaryActive');", page.Html)
@@ -123,7 +123,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job5_TheDeliveredViewListsDeliveredResultsAndSwitchesBack()
+    Public Sub Delivered_TheViewListsDeliveredResultsAndSwitchesBack()
         Dim page = PageSession.SignIn().Post("btnshow", New Dictionary(Of String, String) From {{"Rdelivery", "radDelivered"}})
         Assert.Equal({"B1004-1/F0810"}, page.Rows())
         Assert.Contains("Husband", page.Html)
@@ -133,7 +133,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job6_TheChosenProcedureGroupsReloadTheirResults()
+    Public Sub Groups_TheChosenGroupsReloadTheirResults()
         Dim page = PageSession.SignIn().Post("btnshow", New Dictionary(Of String, String) From {{"hdnNSCode", "CT"}})
         Assert.Equal({"B1002-1/CD", "B1002-1/F1417"}, page.Rows())
         page.Post("btnshow", New Dictionary(Of String, String) From {{"hdnNSCode", "XR,US"}})
@@ -149,7 +149,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job7_SavingADeliveryRemovesTheRowFromPending()
+    Public Sub Save_ADeliveryRemovesTheRowFromPending()
         Dim page = PageSession.SignIn().Post("btnSaveResultDelivery", Delivery("1003", "1", "XR02", "RD000103", "F1012", "Test Nurse"))
         Assert.Contains(Message("Info", "Data Saved Successfully "), page.Html)
         Assert.Equal(Pending.Where(Function(row) row <> "B1003-1/F1012"), page.Rows())
@@ -183,7 +183,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job8_ReDeliveryRecordsANewDeliveryOfADeliveredResult()
+    Public Sub Save_ReDeliveryRecordsANewDeliveryOfADeliveredResult()
         Dim page = PageSession.SignIn().Post("btnshow", New Dictionary(Of String, String) From {{"Rdelivery", "radDelivered"}})
         page.Post("btnSaveResultDelivery", Delivery("1004", "1", "US01", "RD000104", "F0810", "Test Daughter"))
         Assert.Contains(Message("Info", "Data Saved Successfully "), page.Html)
@@ -193,7 +193,7 @@ Public Class ResultDeliveryTests
     End Sub
 
     <Fact>
-    Public Sub Job9_WithoutASessionTheSignInStandInLeadsBackToThePage()
+    Public Sub SignIn_WithoutASessionTheStandInLeadsBackToThePage()
         Dim response = New PageSession(followRedirects:=False).Get(PageSession.PagePath)
         Assert.Equal(HttpStatusCode.Found, response.StatusCode)
         Assert.Equal("/Login.aspx?ReturnUrl=%2fRadiology%2fRadiologyResultDelivery.aspx%3fModule%3dRAD", response.Headers.Location.OriginalString)
